@@ -673,13 +673,13 @@ Public Class frm_Idiomas
                         _ColConexionBD1.Update_BD_Local("Sys_Frm_Idiomas_Maestro", "SIM_Idioma='" & nombreIdiomaTraduccion & "'", "", True, "", False, "", "", "", -1)
 
 
-                        cmdAyudaHtml_Click(txtNuevoIdioma.Text & ".mdb")
+                        cmdAyuda_Click(txtNuevoIdioma.Text & ".mdb", Nothing)
 
 
                     Else
                         _ColConexionBD1.Update_BD_Local("USUARIOS_PROGRAMAS", "UP_Idioma='" & Replace(lblIdioma.Text, "'", "''") & "'", "", True, "", False, "", "", "", -1)
                         _ColConexionBD1.Update_BD_Local("Sys_Frm_Idiomas_Maestro", "SIM_Idioma='" & nombreIdiomaTraduccion & "'", "", True, "", False, "", "", "", -1)
-                        cmdAyudaHtml_Click(lblIdioma.Text & ".mdb")
+                        cmdAyuda_Click(lblIdioma.Text & ".mdb", Nothing)
 
 
                     End If
