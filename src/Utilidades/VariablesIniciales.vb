@@ -5,9 +5,12 @@ Namespace Global.Utilidades
     ''' </summary>
     Public Class VariablesIniciales
 
+        ''' <summary>
+        ''' The provider part of a Jet connection string, ending where the file path begins.
+        ''' </summary>
         Public ReadOnly Property Provider_BBDD As String
             Get
-                Throw New NotImplementedException("VariablesIniciales.Provider_BBDD")
+                Return "Microsoft.Jet.OLEDB.4.0;Data Source="
             End Get
         End Property
 
