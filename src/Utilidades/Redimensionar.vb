@@ -40,21 +40,22 @@ Namespace Global.Utilidades
             If ancho <= 0 Or alto <= 0 Or anchoNuevo <= 0 Or altoNuevo <= 0 Then Exit Sub
             Dim fx As Double = anchoNuevo / ancho, fy As Double = altoNuevo / alto
             ' The new bounds and fonts are worked out from the old ones before anything changes, since
-            ' anchored controls move with the form and controls take their parent's font.
+            ' anchored controls move with the form and controls take their parent's font. A font is
+            ' only made when fonts are scaled.
             Dim limites As New List(Of Tuple(Of Control, Rectangle, Font))
-            CalcularLimites(formulario, fx, fy, If(escalarFuentes, Math.Min(fx, fy), 1), limites)
+            CalcularLimites(formulario, fx, fy, If(escalarFuentes, Math.Min(fx, fy), 0), limites)
             formulario.SuspendLayout()
             formulario.Size = New Size(CInt(anchoNuevo), CInt(altoNuevo))
             For Each limite As Tuple(Of Control, Rectangle, Font) In limites
                 limite.Item1.Bounds = limite.Item2
-                If escalarFuentes Then limite.Item1.Font = limite.Item3
+                If limite.Item3 IsNot Nothing Then limite.Item1.Font = limite.Item3
             Next
             formulario.ResumeLayout()
         End Sub
 
         Private Sub CalcularLimites(ByVal padre As Control, ByVal fx As Double, ByVal fy As Double, ByVal fFuente As Double, ByVal limites As List(Of Tuple(Of Control, Rectangle, Font)))
             For Each c As Control In padre.Controls
-                limites.Add(Tuple.Create(c, New Rectangle(CInt(c.Left * fx), CInt(c.Top * fy), CInt(c.Width * fx), CInt(c.Height * fy)), New Font(c.Font.FontFamily, CSng(c.Font.Size * fFuente), c.Font.Style)))
+                limites.Add(Tuple.Create(c, New Rectangle(CInt(c.Left * fx), CInt(c.Top * fy), CInt(c.Width * fx), CInt(c.Height * fy)), If(fFuente = 0, Nothing, New Font(c.Font.FontFamily, CSng(c.Font.Size * fFuente), c.Font.Style))))
                 CalcularLimites(c, fx, fy, fFuente, limites)
             Next
         End Sub
