@@ -24,12 +24,16 @@ Namespace Global.Utilidades
         End Function
 
         ''' <summary>
-        ''' Reads the whole result of a query, so the reader needs no open connection.
+        ''' Reads the whole result of a query, so the reader needs no open connection. A query with
+        ''' no text reads no rows.
         ''' </summary>
         Public Function ConsultaBD_DataTableReader(ByVal consulta As String) As System.Data.DataTableReader
             Dim datos As New DataSet
-            Dim adaptador As New System.Data.OleDb.OleDbDataAdapter(consulta, _conexion)
-            adaptador.Fill(datos, "Datos")
+            datos.Tables.Add("Datos")
+            If consulta <> "" Then
+                Dim adaptador As New System.Data.OleDb.OleDbDataAdapter(consulta, _conexion)
+                adaptador.Fill(datos, "Datos")
+            End If
             Return datos.Tables("Datos").CreateDataReader()
         End Function
 
