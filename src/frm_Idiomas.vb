@@ -665,7 +665,7 @@ Public Class frm_Idiomas
                     Dim nombreIdiomaTraduccion As String = ""
 
                     'En el caso de que sea el Maestro
-                    If Not lblIdioma.Text = txtNuevoIdioma.Text Then
+                    If lblIdioma.Text = txtNuevoIdioma.Text Then
                         ' Single quotes are doubled so a name such as L'x goes into the SQL
                         ' literal as L''x. SIM_Idioma is written as an empty string in both
                         ' branches.
@@ -694,10 +694,11 @@ Public Class frm_Idiomas
 
                 frSeleccionado.Visible = False
             Else
-                ' Cancel restores the previous name. This assignment raises TextChanged again
-                ' while _IdiomaBDFRM is unchanged, so this handler runs once more for the restored
-                ' name.
+                ' Cancel restores the previous name with the flag off, so the restore does not
+                ' ask again.
+                _IdiomaBDFRM = False
                 lblIdioma.Text = _IdiomaFormulario
+                _IdiomaBDFRM = True
             End If
 
 
@@ -746,13 +747,12 @@ Public Class frm_Idiomas
             cmdModificar.Visible = False
 
             ' The flag is turned off before the label is cleared so this change does not ask
-            ' again. It stays off, so later panel clicks only change the label until
-            ' CargarDatosIniciales runs again.
+            ' again, and back on after, so later panel clicks ask and save.
             _IdiomaBDFRM = False
 
             lblIdioma.Text = ""
 
-            _IdiomaBDFRM = False
+            _IdiomaBDFRM = True
 
             _IdiomaFormulario = ""
 
