@@ -40,7 +40,7 @@ Public Class frm_Idiomas
     Dim _Idiomas As Utilidades.Idiomas
 
     ''' <summary>
-    ''' Single shared copy handed out by Instance. fr_salir_Click and FormClosing reset it to
+    ''' Single shared copy handed out by Instance. cmd_Salir_Click and FormClosing reset it to
     ''' Nothing so the next request builds a fresh form.
     ''' </summary>
     Private Shared _instance As frm_Idiomas
@@ -253,54 +253,54 @@ Public Class frm_Idiomas
 
     End Sub
 
-    Private Sub cmdDepuracion_Click(sender As Object, e As EventArgs) Handles fr_Zoom1.Click
+    Private Sub fr_Zoom1_Click(sender As Object, e As EventArgs) Handles fr_Zoom1.Click
         ' Delegates to Redimensionar, which receives the whole form.
         _Redimensionar.ReducirResolucion(Me)
     End Sub
 
-    Private Sub cmd_Zoom1_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom1.MouseMove
+    Private Sub fr_Zoom1_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom1.MouseMove
         ' Each zoom button and the flag picture show their info label while the pointer is over
         ' them and hide it on leave.
         LblInfo_Zoom1.Visible = True
     End Sub
 
-    Private Sub cmd_Zoom1_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom1.MouseLeave
+    Private Sub fr_Zoom1_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom1.MouseLeave
         LblInfo_Zoom1.Visible = False
     End Sub
 
-    Private Sub cmd_Zoom2_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom2.MouseMove
+    Private Sub fr_Zoom2_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom2.MouseMove
         LblInfo_Zoom2.Visible = True
     End Sub
 
-    Private Sub cmd_Zoom2_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom2.MouseLeave
+    Private Sub fr_Zoom2_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom2.MouseLeave
         LblInfo_Zoom2.Visible = False
     End Sub
 
-    Private Sub cmd_Zoom3_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom3.MouseMove
+    Private Sub fr_Zoom3_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom3.MouseMove
         LblInfo_Zoom3.Visible = True
     End Sub
 
-    Private Sub cmd_Zoom3_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom3.MouseLeave
+    Private Sub fr_Zoom3_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom3.MouseLeave
         LblInfo_Zoom3.Visible = False
     End Sub
 
-    Private Sub cmd_Zoom4_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom4.MouseMove
+    Private Sub fr_Zoom4_MouseMove(sender As Object, e As MouseEventArgs) Handles fr_Zoom4.MouseMove
         LblInfo_Zoom4.Visible = True
     End Sub
 
-    Private Sub cmd_Zoom4_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom4.MouseLeave
+    Private Sub fr_Zoom4_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom4.MouseLeave
         LblInfo_Zoom4.Visible = False
     End Sub
 
-    Private Sub cmd_Zoom4_Click(sender As Object, e As EventArgs) Handles fr_Zoom4.Click
+    Private Sub fr_Zoom4_Click(sender As Object, e As EventArgs) Handles fr_Zoom4.Click
 
     End Sub
 
-    Private Sub Bandera_MouseMove_1(sender As Object, e As MouseEventArgs) Handles Bandera.MouseMove
+    Private Sub Bandera_MouseMove(sender As Object, e As MouseEventArgs) Handles Bandera.MouseMove
         lblInfo_bandera.Visible = True
     End Sub
 
-    Private Sub Bandera_MouseLeave_1(sender As Object, e As EventArgs) Handles Bandera.MouseLeave
+    Private Sub Bandera_MouseLeave(sender As Object, e As EventArgs) Handles Bandera.MouseLeave
         lblInfo_bandera.Visible = False
     End Sub
 
@@ -348,7 +348,7 @@ Public Class frm_Idiomas
     ''' </summary>
     Public Sub PantallaInicial()
 
-        ' Filled before the list is built, because CargarDatosLadoIzquiero adds an extra panel for
+        ' Filled before the list is built, because CargarDatosLadoIzquierdo adds an extra panel for
         ' this name when it is not empty.
         txtNuevoIdioma.Text = ObtenerNombreTraduccion()
 
@@ -367,7 +367,7 @@ Public Class frm_Idiomas
     Public Sub CargarDatosIniciales()
 
         ''Obtiene los datos del idioma en caso de que exista el senario
-        CargarDatosLadoIzquiero()
+        CargarDatosLadoIzquierdo()
 
         frSeleccionado.Visible = False
 
@@ -494,7 +494,7 @@ Public Class frm_Idiomas
     ''' Obtenemos los idiomas y los cargamos en el listado
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub CargarDatosLadoIzquiero()
+    Private Sub CargarDatosLadoIzquierdo()
 
 
         'Variable para controlar la posicion del label
@@ -541,7 +541,7 @@ Public Class frm_Idiomas
             objPanelIdiomas.MostrarImagen = True
 
             'asociamos una accion al panel
-            AddHandler objPanelIdiomas.ClickBoton, AddressOf frSeccionesPanel_ClickBoton
+            AddHandler objPanelIdiomas.ClickBoton, AddressOf objPanelIdiomas_ClickBoton
 
             coleccion.Add(objPanelIdiomas)
 
@@ -567,7 +567,7 @@ Public Class frm_Idiomas
             'de datos. Esto nos servirá para winformrar después
             objPanelIdiomas.Valor = txtNuevoIdioma.Text
             'asociamos una accion al panel
-            AddHandler objPanelIdiomas.ClickBoton, AddressOf frSeccionesPanel_ClickBoton
+            AddHandler objPanelIdiomas.ClickBoton, AddressOf objPanelIdiomas_ClickBoton
 
 
             coleccion.Add(objPanelIdiomas)
@@ -599,14 +599,14 @@ Public Class frm_Idiomas
         obj.Show()
     End Sub
 
-    Private Sub cmdModificarNombre_GotFocus(sender As Object, e As EventArgs) Handles txtNuevoIdioma.GotFocus
+    Private Sub txtNuevoIdioma_GotFocus(sender As Object, e As EventArgs) Handles txtNuevoIdioma.GotFocus
         ' The text box takes the focus colour from Colorear and goes back to the normal text box
         ' colour when it loses focus.
         txtNuevoIdioma.BackColor = _Colorear.ObtenerColor_Foco
 
     End Sub
 
-    Private Sub cmdModificarNombre_LostFocus(sender As Object, e As EventArgs) Handles txtNuevoIdioma.LostFocus
+    Private Sub txtNuevoIdioma_LostFocus(sender As Object, e As EventArgs) Handles txtNuevoIdioma.LostFocus
         txtNuevoIdioma.BackColor = _Colorear.ObtenercolorTextBox
     End Sub
 
@@ -619,7 +619,7 @@ Public Class frm_Idiomas
         End If
     End Sub
 
-    Private Sub frSeccionesPanel_ClickBoton(sender As Object, pz As PanelTactil.ObjetoPanel)
+    Private Sub objPanelIdiomas_ClickBoton(sender As Object, pz As PanelTactil.ObjetoPanel)
         Dim LlistaSeccionsPanel As New PanelTactil.ObjetoPanel
 
         LlistaSeccionsPanel = pz
@@ -717,7 +717,7 @@ Public Class frm_Idiomas
     End Sub
 
 
-    Private Sub fr_salir_Click(sender As Object, e As EventArgs) Handles cmd_Salir.Click
+    Private Sub cmd_Salir_Click(sender As Object, e As EventArgs) Handles cmd_Salir.Click
         ' The instance is cleared before Close, so Instance builds a new form next time.
         ' FormClosing clears it too.
         _instance = Nothing
@@ -725,7 +725,7 @@ Public Class frm_Idiomas
     End Sub
 
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Dim Pregunta As String = ""
 
@@ -827,7 +827,7 @@ Public Class frm_Idiomas
         Me.frNuevaTraduccion.Visible = False
     End Sub
 
-    Private Sub ImagenTitulo_Click_1(sender As Object, e As EventArgs) Handles ImagenTitulo.Click
+    Private Sub ImagenTitulo_Click(sender As Object, e As EventArgs) Handles ImagenTitulo.Click
         ' Shows the name of the executing assembly in the button panel.
         lblDll.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Name
         lblDll.Visible = True
