@@ -352,7 +352,7 @@ Public Class frm_Idiomas
         ' this name when it is not empty.
         txtNuevoIdioma.Text = ObtenerNombreTraduccion()
 
-        'Reckizamos las siguientes comprobaciones:
+        'Realizamos las siguientes comprobaciones:
 
         'Comprobamos si esta creada la tabla de idiomas, en caso de que no exista la creamos 
         CrearTraducciones()
@@ -366,7 +366,7 @@ Public Class frm_Idiomas
 
     Public Sub CargarDatosIniciales()
 
-        ''Obtiene los datos del idioma en caso de que exista el senario
+        ''Obtiene los datos del idioma en caso de que exista el escenario
         CargarDatosLadoIzquierdo()
 
         frSeleccionado.Visible = False
@@ -421,7 +421,7 @@ Public Class frm_Idiomas
 
             ' Makes sure an empty <name>.mdb file exists in the startup folder. Close releases the
             ' handle right away so the file is not left locked.
-            If Not System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & nombreIdiomaActual & ".mdb") = True Then
+            If Not System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & nombreIdiomaActual & ".mdb") Then
 
                 System.IO.File.Create(System.Windows.Forms.Application.StartupPath & "\" & nombreIdiomaActual & ".mdb").Close()
 
@@ -497,9 +497,6 @@ Public Class frm_Idiomas
     Private Sub CargarDatosLadoIzquierdo()
 
 
-        'Variable para controlar la posicion del label
-        Dim valor As Integer = 20
-
         Dim coleccion As New List(Of Object)
 
         ' Every row becomes one panel button, in the order the query returns the rows.
@@ -536,7 +533,7 @@ Public Class frm_Idiomas
 
             'Adjuntamos a cada panel el contenido de un campo de la base de datos.
             'En este caso vamos a poner en cada panel el codigo de la pz de la base 
-            'de datos. Esto nos servirá para winformrar después
+            'de datos. Esto nos servirá para informar después
             objPanelIdiomas.Valor = cnIdiomas("Descripcion")
             objPanelIdiomas.MostrarImagen = True
 
@@ -544,8 +541,6 @@ Public Class frm_Idiomas
             AddHandler objPanelIdiomas.ClickBoton, AddressOf objPanelIdiomas_ClickBoton
 
             coleccion.Add(objPanelIdiomas)
-
-            valor = valor + 70
 
 
         Loop
@@ -564,7 +559,7 @@ Public Class frm_Idiomas
             objPanelIdiomas.Anchor = AnchorStyles.Left Or AnchorStyles.Right
             'Adjuntamos a cada panel el contenido de un campo de la base de datos.
             'En este caso vamos a poner en cada panel el codigo de la pz de la base 
-            'de datos. Esto nos servirá para winformrar después
+            'de datos. Esto nos servirá para informar después
             objPanelIdiomas.Valor = txtNuevoIdioma.Text
             'asociamos una accion al panel
             AddHandler objPanelIdiomas.ClickBoton, AddressOf objPanelIdiomas_ClickBoton
@@ -620,14 +615,10 @@ Public Class frm_Idiomas
     End Sub
 
     Private Sub objPanelIdiomas_ClickBoton(sender As Object, pz As PanelTactil.ObjetoPanel)
-        Dim LlistaSeccionsPanel As New PanelTactil.ObjetoPanel
-
-        LlistaSeccionsPanel = pz
-
         ' Setting the label is what starts the change. lblIdioma_TextChanged does the confirmation
         ' and the writes, and it fires only when the text really differs, so clicking the current
         ' language does nothing.
-        lblIdioma.Text = LlistaSeccionsPanel.TextoLabel
+        lblIdioma.Text = pz.TextoLabel
 
     End Sub
 
@@ -645,7 +636,7 @@ Public Class frm_Idiomas
             Dim result As MsgBoxResult = MsgBox(mensaje, MsgBoxStyle.OkCancel, StringResources.ReadString(2586))
 
             'Comprobamos si dice que si
-            If result = 1 Then
+            If result = MsgBoxResult.Ok Then
 
                 'Comprobamos si el idioma a cambiar no el predeterminado
                 If lblIdioma.Text = "" Then
@@ -727,16 +718,14 @@ Public Class frm_Idiomas
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        Dim Pregunta As String = ""
-
-        Pregunta = "Desea Borrar el idioma?"
+        Dim Pregunta As String = "Desea Borrar el idioma?"
 
         ' Asks for confirmation and then empties the stored language in both tables. Files and
         ' tables stay in place.
         Dim result As MsgBoxResult = MsgBox(Pregunta, MsgBoxStyle.OkCancel, StringResources.ReadString(2586))
 
         'Comprobamos si dice que si
-        If result = 1 Then
+        If result = MsgBoxResult.Ok Then
 
             Dim NombreIdioma As String = ""
 
