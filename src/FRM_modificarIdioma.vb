@@ -277,7 +277,7 @@ Public Class frm_ModificarIdioma
         Frame4.Height = lbIdiomas.Top - 40
     End Sub
 
-    Private Sub fr_SalirConfDia2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Salir.Click
+    Private Sub cmd_Salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Salir.Click
         instancia = Nothing
         Me.Close()
 
@@ -350,7 +350,7 @@ Public Class frm_ModificarIdioma
     ''' <summary>
     ''' Nothing happens when no matching PDF exists.
     ''' </summary>
-    Private Sub cmd_ayuda1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Ayuda.Click
+    Private Sub cmd_Ayuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Ayuda.Click
         If IO.File.Exists(Application.StartupPath + "\..\ayudas\" + LCase(Replace(lblTitulo.Text, "/frm_", "", , , CompareMethod.Text)) + ".pdf") Then Process.Start(Application.StartupPath + "\..\ayudas\" + LCase(Replace(lblTitulo.Text, "/frm_", "", , , CompareMethod.Text)) + ".pdf")
 
     End Sub
@@ -493,7 +493,7 @@ Public Class frm_ModificarIdioma
     ''' </summary>
     Private Sub ExportarMaestroMensajesTraduccion()
 
-        Dim archivo As String
+        Dim linea As String
         If File.Exists(Application.StartupPath + "\MensajesTraducidos_" + _idiomaTrad + ".txt") Then
             File.Delete(Application.StartupPath + "\MensajesTraducidos_" + _idiomaTrad + ".txt")
         End If
@@ -502,8 +502,8 @@ Public Class frm_ModificarIdioma
         Dim dr As DataTableReader = conexionBase.ConsultaBD_DataTableReader("SELECT * FROM MensajesTraducidos")
 
         While dr.Read
-            archivo = dr("Caption") & "£" & dr("Traduccion")
-            sw.WriteLine(archivo)
+            linea = dr("Caption") & "£" & dr("Traduccion")
+            sw.WriteLine(linea)
             sw.Flush()
         End While
         sw.Close()
@@ -518,8 +518,8 @@ Public Class frm_ModificarIdioma
     End Sub
 
     Private Sub txtTraducido_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTraducido.KeyPress
-        ' Enter, character 13, saves exactly as the accept button does.
-        If Asc(e.KeyChar) = 13 Then
+        ' Enter saves exactly as the accept button does.
+        If e.KeyChar = ControlChars.Cr Then
             cmdAceptar_Click(sender, e)
         End If
 
